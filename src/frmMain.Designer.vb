@@ -24,6 +24,7 @@ Partial Class frmMain
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.mnuMain = New System.Windows.Forms.MenuStrip()
+        Me.mnuCamera = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuConnect = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuDisconnect = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSettings = New System.Windows.Forms.ToolStripMenuItem()
@@ -43,34 +44,41 @@ Partial Class frmMain
         '
         'mnuMain
         '
-        Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuConnect, Me.mnuDisconnect, Me.mnuSettings, Me.mnuOnTop})
+        Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCamera})
         Me.mnuMain.Location = New System.Drawing.Point(0, 0)
         Me.mnuMain.Name = "mnuMain"
         Me.mnuMain.Size = New System.Drawing.Size(640, 24)
         Me.mnuMain.TabIndex = 0
         '
+        'mnuCamera
+        '
+        Me.mnuCamera.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuConnect, Me.mnuDisconnect, Me.mnuSettings, Me.mnuOnTop})
+        Me.mnuCamera.Name = "mnuCamera"
+        Me.mnuCamera.Size = New System.Drawing.Size(60, 20)
+        Me.mnuCamera.Text = "&Camera"
+        '
         'mnuConnect
         '
         Me.mnuConnect.Name = "mnuConnect"
-        Me.mnuConnect.Size = New System.Drawing.Size(64, 20)
+        Me.mnuConnect.Size = New System.Drawing.Size(152, 22)
         Me.mnuConnect.Text = "&Connect"
         '
         'mnuDisconnect
         '
         Me.mnuDisconnect.Name = "mnuDisconnect"
-        Me.mnuDisconnect.Size = New System.Drawing.Size(78, 20)
+        Me.mnuDisconnect.Size = New System.Drawing.Size(152, 22)
         Me.mnuDisconnect.Text = "&Disconnect"
         '
         'mnuSettings
         '
         Me.mnuSettings.Name = "mnuSettings"
-        Me.mnuSettings.Size = New System.Drawing.Size(70, 20)
+        Me.mnuSettings.Size = New System.Drawing.Size(152, 22)
         Me.mnuSettings.Text = "&Settings..."
         '
         'mnuOnTop
         '
         Me.mnuOnTop.Name = "mnuOnTop"
-        Me.mnuOnTop.Size = New System.Drawing.Size(94, 20)
+        Me.mnuOnTop.Size = New System.Drawing.Size(152, 22)
         Me.mnuOnTop.Text = "Always on &top"
         '
         'stsMain
@@ -130,6 +138,7 @@ Partial Class frmMain
 
     End Sub
     Friend WithEvents mnuMain As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuCamera As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuConnect As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuDisconnect As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSettings As System.Windows.Forms.ToolStripMenuItem
