@@ -81,10 +81,11 @@ Partial Public NotInheritable Class JpegLoader
                 Dim job As New ReadContext.ReadJob With {.Reader = New BinaryReader(response.GetResponseStream()), .Context = context}
                 job.Execute()
             End Using
+            StatusChangedHandler("Disconnected")
         Catch ex As Exception
-            If Not mStopRequested Then StatusChangedHandler("Error: " & ex.Message)
+            ' An error stays in the status line, unless it comes from a requested stop.
+            StatusChangedHandler(If(mStopRequested, "Disconnected", "Error: " & ex.Message))
         End Try
-        StatusChangedHandler("Disconnected")
         If Not mStopRequested Then StopRequestHandler()
     End Sub
 

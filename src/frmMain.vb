@@ -234,7 +234,7 @@ Public Class frmMain
     ''' Minimising hides the window into the tray, disconnecting first when disconnectOnMinimise is set.
     ''' </summary>
     Private Sub frmMain_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
-        If WindowState <> FormWindowState.Minimized Then Return
+        If WindowState <> FormWindowState.Minimized OrElse trayIcon.Visible Then Return
         Hide()
         trayIcon.Visible = True
         mReconnectOnRestore = mConnected AndAlso GetSettings().disconnectOnMinimise
@@ -242,9 +242,9 @@ Public Class frmMain
     End Sub
 
     Private Sub trayIcon_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles trayIcon.DoubleClick
-        trayIcon.Visible = False
         Show()
         WindowState = FormWindowState.Normal
+        trayIcon.Visible = False
         If mReconnectOnRestore Then Connect()
     End Sub
 End Class
