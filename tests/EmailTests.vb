@@ -30,8 +30,8 @@ Public Class EmailTests
         Dim main = OpenMain()
         main.mnuConnect.PerformClick()
         Assert.That(Pump(Function() main.EmailQueueCount() = 2 AndAlso main.lblStatus.Text.StartsWith("Email not sent"), 12), main.lblStatus.Text)
-        Dim motion = main.lblMotion.Text
-        Assert.That(Pump(Function() main.lblMotion.Text <> motion AndAlso CSng(main.lblMotion.Text.Substring(8).TrimEnd("%"c)) > 2, 6))
+        Assert.That(Pump(Function() CSng(main.lblMotion.Text.Substring(8).TrimEnd("%"c)) <= 2, 6))
+        Assert.That(Pump(Function() CSng(main.lblMotion.Text.Substring(8).TrimEnd("%"c)) > 2, 6))
         Assert.That(main.EmailQueueCount(), [Is].EqualTo(2))
         main.mnuDisconnect.PerformClick()
 
