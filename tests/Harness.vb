@@ -1,3 +1,4 @@
+Imports System.Diagnostics
 Imports System.Threading
 Imports Camera
 
@@ -7,15 +8,20 @@ Imports Camera
 ''' </summary>
 Friend Module Harness
     Public Const CameraPort As Integer = 18181
-    Private mCamera As CameraServer
+    Private mCamera As Process
 
+    ''' <summary>
+    ''' Starts the stand-in camera in its own process, as a user does, and waits until it serves.
+    ''' </summary>
     Public Sub StartCamera()
-        mCamera = New CameraServer(CameraPort, "videostream.cgi", "admin", "secret")
-        mCamera.Start()
+        Dim arguments As String = """" & GetType(CameraServer).Assembly.Location & """ " & CameraPort & " videostream.cgi admin secret"
+        mCamera = Process.Start(New ProcessStartInfo("mono", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        mCamera.StandardOutput.ReadLine()
     End Sub
 
     Public Sub StopCamera()
-        mCamera.Stop()
+        mCamera.Kill()
+        mCamera.WaitForExit()
     End Sub
 
     ''' <summary>

@@ -26,7 +26,6 @@ Public NotInheritable Class CameraServer
     Private ReadOnly mListener As New HttpListener
     Private ReadOnly mPage As String
     Private ReadOnly mCredentials As String
-    Private mRunning As Boolean
 
     Public Sub New(ByVal port As Integer, ByVal page As String, ByVal login As String, ByVal password As String)
         mListener.Prefixes.Add("http://127.0.0.1:" & port & "/")
@@ -35,32 +34,16 @@ Public NotInheritable Class CameraServer
     End Sub
 
     Public Sub Start()
-        mRunning = True
         mListener.Start()
         Dim listening As New Thread(AddressOf Listen) With {.IsBackground = True}
         listening.Start()
     End Sub
 
-    ''' <summary>
-    ''' Ends every stream and stops listening.
-    ''' </summary>
-    Public Sub [Stop]()
-        mRunning = False
-        Thread.Sleep(300)
-        mListener.Close()
-    End Sub
-
     Private Sub Listen()
-        Do While mRunning
-            Try
-                Dim context As HttpListenerContext = mListener.GetContext()
-                Dim serving As New Thread(Sub() Serve(context)) With {.IsBackground = True}
-                serving.Start()
-            Catch ex As HttpListenerException
-                Return
-            Catch ex As ObjectDisposedException
-                Return
-            End Try
+        Do
+            Dim context As HttpListenerContext = mListener.GetContext()
+            Dim serving As New Thread(Sub() Serve(context)) With {.IsBackground = True}
+            serving.Start()
         Loop
     End Sub
 
@@ -76,7 +59,7 @@ Public NotInheritable Class CameraServer
                 Dim size As Size = If(context.Request.QueryString("resolution") = "8", New Size(320, 240), New Size(640, 480))
                 response.ContentType = "multipart/x-mixed-replace; boundary=frame"
                 Dim number As Integer = 0
-                Do While mRunning
+                Do
                     number += 1
                     Dim jpeg As Byte() = DrawFrame(size, number)
                     Dim header As Byte() = Encoding.ASCII.GetBytes("--frame" & vbCrLf & "Content-Type: image/jpeg" & vbCrLf & "Content-Length: " & jpeg.Length & vbCrLf & vbCrLf)
