@@ -44,12 +44,14 @@ Public Class LiveVideoTests
         Dim loader As New JpegLoader
         Dim frames As Integer = 0
         AddHandler loader.FrameReady, Sub(sender, e) Interlocked.Increment(frames)
-        loader.StartFetch(Sub() Console.WriteLine("fetch started"), Sub(status) Console.WriteLine(status), Sub() Console.WriteLine("stream ended"))
+        Dim statuses As New List(Of String)
+        loader.StartFetch(Sub() statuses.Add("fetch started"), AddressOf statuses.Add, Sub() statuses.Add("stream ended"))
         Assert.That(JpegLoader.ReadyEvent.WaitOne(10000))
         Thread.Sleep(2000)
         loader.StopFetch()
         Assert.That(loader.CurrentBitmap.Size, [Is].EqualTo(New Size(320, 240)))
         Assert.That(frames, [Is].InRange(3, 6))
+        Assert.That(statuses, [Is].EqualTo({"fetch started", "Connecting to http://127.0.0.1:18181/videostream.cgi?resolution=8", "Connected", "Disconnected"}))
     End Sub
 
     <Test>
