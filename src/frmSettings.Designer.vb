@@ -1190,7 +1190,8 @@ Partial Class frmSettings
         'numEmailPort
         '
         Me.numEmailPort.Location = New System.Drawing.Point(394, 15)
-        Me.numEmailPort.Maximum = New Decimal(New Integer() {99999, 0, 0, 0})
+        Me.numEmailPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
+        Me.numEmailPort.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.numEmailPort.Name = "numEmailPort"
         Me.numEmailPort.Size = New System.Drawing.Size(68, 20)
         Me.numEmailPort.TabIndex = 67
