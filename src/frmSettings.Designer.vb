@@ -28,9 +28,9 @@ Partial Class frmSettings
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.chkDisconnectOnMinimise = New System.Windows.Forms.CheckBox()
-        Me.chkCameraAutoConnect2 = New System.Windows.Forms.CheckBox()
+        Me.chkCameraAutoConnect = New System.Windows.Forms.CheckBox()
         Me.Label8 = New System.Windows.Forms.Label()
-        Me.numCameraReconnectTimeout2 = New System.Windows.Forms.NumericUpDown()
+        Me.numCameraReconnectTimeout = New System.Windows.Forms.NumericUpDown()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.numCameraTimeout = New System.Windows.Forms.NumericUpDown()
@@ -39,7 +39,7 @@ Partial Class frmSettings
         Me.Label5 = New System.Windows.Forms.Label()
         Me.txtCameraPassword = New System.Windows.Forms.TextBox()
         Me.txtCameraLogin = New System.Windows.Forms.TextBox()
-        Me.numCameraPort2 = New System.Windows.Forms.NumericUpDown()
+        Me.numCameraPort = New System.Windows.Forms.NumericUpDown()
         Me.txtCameraURL = New System.Windows.Forms.TextBox()
         Me.butSaveAndClose = New System.Windows.Forms.Button()
         Me.butClose = New System.Windows.Forms.Button()
@@ -47,15 +47,15 @@ Partial Class frmSettings
         Me.radFPS1e5 = New System.Windows.Forms.RadioButton()
         Me.radFPS1e4 = New System.Windows.Forms.RadioButton()
         Me.radFPS1e3 = New System.Windows.Forms.RadioButton()
-        Me.radFPS1e22 = New System.Windows.Forms.RadioButton()
-        Me.radFPS12 = New System.Windows.Forms.RadioButton()
+        Me.radFPS1e2 = New System.Windows.Forms.RadioButton()
+        Me.radFPS1 = New System.Windows.Forms.RadioButton()
         Me.radFPS2 = New System.Windows.Forms.RadioButton()
-        Me.radFPS32 = New System.Windows.Forms.RadioButton()
-        Me.radFPS52 = New System.Windows.Forms.RadioButton()
-        Me.radFPS102 = New System.Windows.Forms.RadioButton()
-        Me.radFPS152 = New System.Windows.Forms.RadioButton()
-        Me.radFPS202 = New System.Windows.Forms.RadioButton()
-        Me.radFPSMax2 = New System.Windows.Forms.RadioButton()
+        Me.radFPS3 = New System.Windows.Forms.RadioButton()
+        Me.radFPS5 = New System.Windows.Forms.RadioButton()
+        Me.radFPS10 = New System.Windows.Forms.RadioButton()
+        Me.radFPS15 = New System.Windows.Forms.RadioButton()
+        Me.radFPS20 = New System.Windows.Forms.RadioButton()
+        Me.radFPSMax = New System.Windows.Forms.RadioButton()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.radResolutionDefault = New System.Windows.Forms.RadioButton()
         Me.radResolution32 = New System.Windows.Forms.RadioButton()
@@ -64,11 +64,11 @@ Partial Class frmSettings
         Me.label112 = New System.Windows.Forms.Label()
         Me.label10 = New System.Windows.Forms.Label()
         Me.numAutoScreenshotInterval = New System.Windows.Forms.NumericUpDown()
-        Me.chkAutoScreenshot2 = New System.Windows.Forms.CheckBox()
+        Me.chkAutoScreenshot = New System.Windows.Forms.CheckBox()
         Me.label17 = New System.Windows.Forms.Label()
         Me.chkMotionScreenshot = New System.Windows.Forms.CheckBox()
         Me.chkMotionDetect = New System.Windows.Forms.CheckBox()
-        Me.TabControl12 = New System.Windows.Forms.TabControl()
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.label382 = New System.Windows.Forms.Label()
         Me.chkAutoReconnect = New System.Windows.Forms.CheckBox()
@@ -110,8 +110,8 @@ Partial Class frmSettings
         Me.label262 = New System.Windows.Forms.Label()
         Me.txtEmailPassword = New System.Windows.Forms.MaskedTextBox()
         Me.txtEmailUserName = New System.Windows.Forms.TextBox()
-        Me.chkEmailSSL2 = New System.Windows.Forms.CheckBox()
-        Me.lblEmailQueue2 = New System.Windows.Forms.Label()
+        Me.chkEmailSSL = New System.Windows.Forms.CheckBox()
+        Me.lblEmailQueue = New System.Windows.Forms.Label()
         Me.label272 = New System.Windows.Forms.Label()
         Me.butClearEmailQueue = New System.Windows.Forms.Button()
         Me.label282 = New System.Windows.Forms.Label()
@@ -121,13 +121,13 @@ Partial Class frmSettings
         Me.numEmailPort = New System.Windows.Forms.NumericUpDown()
         Me.txtEmailSMTP = New System.Windows.Forms.TextBox()
         Me.label312 = New System.Windows.Forms.Label()
-        CType(Me.numCameraReconnectTimeout2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numCameraReconnectTimeout, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numCameraTimeout, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.numCameraPort2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numCameraPort, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox22.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
         CType(Me.numAutoScreenshotInterval, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.TabControl12.SuspendLayout()
+        Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.TabPage2.SuspendLayout()
         Me.TabPage3.SuspendLayout()
@@ -194,16 +194,16 @@ Partial Class frmSettings
         Me.chkDisconnectOnMinimise.Text = "Automatically connect when the application starts:"
         Me.chkDisconnectOnMinimise.UseVisualStyleBackColor = True
         '
-        'chkCameraAutoConnect2
+        'chkCameraAutoConnect
         '
-        Me.chkCameraAutoConnect2.AutoSize = True
-        Me.chkCameraAutoConnect2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkCameraAutoConnect2.Location = New System.Drawing.Point(17, 216)
-        Me.chkCameraAutoConnect2.Name = "chkCameraAutoConnect"
-        Me.chkCameraAutoConnect2.Size = New System.Drawing.Size(131, 17)
-        Me.chkCameraAutoConnect2.TabIndex = 16
-        Me.chkCameraAutoConnect2.Text = "Automatically reconnect:"
-        Me.chkCameraAutoConnect2.UseVisualStyleBackColor = True
+        Me.chkCameraAutoConnect.AutoSize = True
+        Me.chkCameraAutoConnect.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkCameraAutoConnect.Location = New System.Drawing.Point(17, 216)
+        Me.chkCameraAutoConnect.Name = "chkCameraAutoConnect"
+        Me.chkCameraAutoConnect.Size = New System.Drawing.Size(131, 17)
+        Me.chkCameraAutoConnect.TabIndex = 16
+        Me.chkCameraAutoConnect.Text = "Automatically reconnect:"
+        Me.chkCameraAutoConnect.UseVisualStyleBackColor = True
         '
         'Label8
         '
@@ -215,16 +215,16 @@ Partial Class frmSettings
         Me.Label8.TabIndex = 15
         Me.Label8.Text = "seconds."
         '
-        'numCameraReconnectTimeout2
+        'numCameraReconnectTimeout
         '
-        Me.numCameraReconnectTimeout2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.numCameraReconnectTimeout2.Location = New System.Drawing.Point(218, 119)
-        Me.numCameraReconnectTimeout2.Maximum = New Decimal(New Integer() {5000, 0, 0, 0})
-        Me.numCameraReconnectTimeout2.Minimum = New Decimal(New Integer() {10, 0, 0, 0})
-        Me.numCameraReconnectTimeout2.Name = "numCameraReconnectTimeout"
-        Me.numCameraReconnectTimeout2.Size = New System.Drawing.Size(58, 20)
-        Me.numCameraReconnectTimeout2.TabIndex = 13
-        Me.numCameraReconnectTimeout2.Value = New Decimal(New Integer() {30, 0, 0, 0})
+        Me.numCameraReconnectTimeout.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.numCameraReconnectTimeout.Location = New System.Drawing.Point(218, 119)
+        Me.numCameraReconnectTimeout.Maximum = New Decimal(New Integer() {5000, 0, 0, 0})
+        Me.numCameraReconnectTimeout.Minimum = New Decimal(New Integer() {10, 0, 0, 0})
+        Me.numCameraReconnectTimeout.Name = "numCameraReconnectTimeout"
+        Me.numCameraReconnectTimeout.Size = New System.Drawing.Size(58, 20)
+        Me.numCameraReconnectTimeout.TabIndex = 13
+        Me.numCameraReconnectTimeout.Value = New Decimal(New Integer() {30, 0, 0, 0})
         '
         'Label9
         '
@@ -302,16 +302,16 @@ Partial Class frmSettings
         Me.txtCameraLogin.Size = New System.Drawing.Size(278, 20)
         Me.txtCameraLogin.TabIndex = 4
         '
-        'numCameraPort2
+        'numCameraPort
         '
-        Me.numCameraPort2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.numCameraPort2.Location = New System.Drawing.Point(52, 41)
-        Me.numCameraPort2.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.numCameraPort2.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
-        Me.numCameraPort2.Name = "numCameraPort"
-        Me.numCameraPort2.Size = New System.Drawing.Size(70, 20)
-        Me.numCameraPort2.TabIndex = 1
-        Me.numCameraPort2.Value = New Decimal(New Integer() {80, 0, 0, 0})
+        Me.numCameraPort.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.numCameraPort.Location = New System.Drawing.Point(52, 41)
+        Me.numCameraPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
+        Me.numCameraPort.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.numCameraPort.Name = "numCameraPort"
+        Me.numCameraPort.Size = New System.Drawing.Size(70, 20)
+        Me.numCameraPort.TabIndex = 1
+        Me.numCameraPort.Value = New Decimal(New Integer() {80, 0, 0, 0})
         '
         'txtCameraURL
         '
@@ -347,15 +347,15 @@ Partial Class frmSettings
         Me.GroupBox22.Controls.Add(Me.radFPS1e5)
         Me.GroupBox22.Controls.Add(Me.radFPS1e4)
         Me.GroupBox22.Controls.Add(Me.radFPS1e3)
-        Me.GroupBox22.Controls.Add(Me.radFPS1e22)
-        Me.GroupBox22.Controls.Add(Me.radFPS12)
+        Me.GroupBox22.Controls.Add(Me.radFPS1e2)
+        Me.GroupBox22.Controls.Add(Me.radFPS1)
         Me.GroupBox22.Controls.Add(Me.radFPS2)
-        Me.GroupBox22.Controls.Add(Me.radFPS32)
-        Me.GroupBox22.Controls.Add(Me.radFPS52)
-        Me.GroupBox22.Controls.Add(Me.radFPS102)
-        Me.GroupBox22.Controls.Add(Me.radFPS152)
-        Me.GroupBox22.Controls.Add(Me.radFPS202)
-        Me.GroupBox22.Controls.Add(Me.radFPSMax2)
+        Me.GroupBox22.Controls.Add(Me.radFPS3)
+        Me.GroupBox22.Controls.Add(Me.radFPS5)
+        Me.GroupBox22.Controls.Add(Me.radFPS10)
+        Me.GroupBox22.Controls.Add(Me.radFPS15)
+        Me.GroupBox22.Controls.Add(Me.radFPS20)
+        Me.GroupBox22.Controls.Add(Me.radFPSMax)
         Me.GroupBox22.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox22.Location = New System.Drawing.Point(16, 15)
         Me.GroupBox22.Name = "GroupBox2"
@@ -397,27 +397,27 @@ Partial Class frmSettings
         Me.radFPS1e3.Text = ".001fps"
         Me.radFPS1e3.UseVisualStyleBackColor = True
         '
-        'radFPS1e22
+        'radFPS1e2
         '
-        Me.radFPS1e22.AutoSize = True
-        Me.radFPS1e22.Location = New System.Drawing.Point(141, 30)
-        Me.radFPS1e22.Name = "radFPS1e2"
-        Me.radFPS1e22.Size = New System.Drawing.Size(45, 17)
-        Me.radFPS1e22.TabIndex = 8
-        Me.radFPS1e22.TabStop = True
-        Me.radFPS1e22.Text = ".01fps"
-        Me.radFPS1e22.UseVisualStyleBackColor = True
+        Me.radFPS1e2.AutoSize = True
+        Me.radFPS1e2.Location = New System.Drawing.Point(141, 30)
+        Me.radFPS1e2.Name = "radFPS1e2"
+        Me.radFPS1e2.Size = New System.Drawing.Size(45, 17)
+        Me.radFPS1e2.TabIndex = 8
+        Me.radFPS1e2.TabStop = True
+        Me.radFPS1e2.Text = ".01fps"
+        Me.radFPS1e2.UseVisualStyleBackColor = True
         '
-        'radFPS12
+        'radFPS1
         '
-        Me.radFPS12.AutoSize = True
-        Me.radFPS12.Location = New System.Drawing.Point(82, 99)
-        Me.radFPS12.Name = "radFPS1"
-        Me.radFPS12.Size = New System.Drawing.Size(32, 17)
-        Me.radFPS12.TabIndex = 7
-        Me.radFPS12.TabStop = True
-        Me.radFPS12.Text = "1fps"
-        Me.radFPS12.UseVisualStyleBackColor = True
+        Me.radFPS1.AutoSize = True
+        Me.radFPS1.Location = New System.Drawing.Point(82, 99)
+        Me.radFPS1.Name = "radFPS1"
+        Me.radFPS1.Size = New System.Drawing.Size(32, 17)
+        Me.radFPS1.TabIndex = 7
+        Me.radFPS1.TabStop = True
+        Me.radFPS1.Text = "1fps"
+        Me.radFPS1.UseVisualStyleBackColor = True
         '
         'radFPS2
         '
@@ -430,71 +430,71 @@ Partial Class frmSettings
         Me.radFPS2.Text = "2fps"
         Me.radFPS2.UseVisualStyleBackColor = True
         '
-        'radFPS32
+        'radFPS3
         '
-        Me.radFPS32.AutoSize = True
-        Me.radFPS32.Location = New System.Drawing.Point(82, 53)
-        Me.radFPS32.Name = "radFPS3"
-        Me.radFPS32.Size = New System.Drawing.Size(32, 17)
-        Me.radFPS32.TabIndex = 5
-        Me.radFPS32.TabStop = True
-        Me.radFPS32.Text = "3fps"
-        Me.radFPS32.UseVisualStyleBackColor = True
+        Me.radFPS3.AutoSize = True
+        Me.radFPS3.Location = New System.Drawing.Point(82, 53)
+        Me.radFPS3.Name = "radFPS3"
+        Me.radFPS3.Size = New System.Drawing.Size(32, 17)
+        Me.radFPS3.TabIndex = 5
+        Me.radFPS3.TabStop = True
+        Me.radFPS3.Text = "3fps"
+        Me.radFPS3.UseVisualStyleBackColor = True
         '
-        'radFPS52
+        'radFPS5
         '
-        Me.radFPS52.AutoSize = True
-        Me.radFPS52.Location = New System.Drawing.Point(82, 30)
-        Me.radFPS52.Name = "radFPS5"
-        Me.radFPS52.Size = New System.Drawing.Size(32, 17)
-        Me.radFPS52.TabIndex = 4
-        Me.radFPS52.TabStop = True
-        Me.radFPS52.Text = "5fps"
-        Me.radFPS52.UseVisualStyleBackColor = True
+        Me.radFPS5.AutoSize = True
+        Me.radFPS5.Location = New System.Drawing.Point(82, 30)
+        Me.radFPS5.Name = "radFPS5"
+        Me.radFPS5.Size = New System.Drawing.Size(32, 17)
+        Me.radFPS5.TabIndex = 4
+        Me.radFPS5.TabStop = True
+        Me.radFPS5.Text = "5fps"
+        Me.radFPS5.UseVisualStyleBackColor = True
         '
-        'radFPS102
+        'radFPS10
         '
-        Me.radFPS102.AutoSize = True
-        Me.radFPS102.Location = New System.Drawing.Point(18, 99)
-        Me.radFPS102.Name = "radFPS10"
-        Me.radFPS102.Size = New System.Drawing.Size(39, 17)
-        Me.radFPS102.TabIndex = 3
-        Me.radFPS102.TabStop = True
-        Me.radFPS102.Text = "10fps"
-        Me.radFPS102.UseVisualStyleBackColor = True
+        Me.radFPS10.AutoSize = True
+        Me.radFPS10.Location = New System.Drawing.Point(18, 99)
+        Me.radFPS10.Name = "radFPS10"
+        Me.radFPS10.Size = New System.Drawing.Size(39, 17)
+        Me.radFPS10.TabIndex = 3
+        Me.radFPS10.TabStop = True
+        Me.radFPS10.Text = "10fps"
+        Me.radFPS10.UseVisualStyleBackColor = True
         '
-        'radFPS152
+        'radFPS15
         '
-        Me.radFPS152.AutoSize = True
-        Me.radFPS152.Location = New System.Drawing.Point(18, 76)
-        Me.radFPS152.Name = "radFPS15"
-        Me.radFPS152.Size = New System.Drawing.Size(39, 17)
-        Me.radFPS152.TabIndex = 2
-        Me.radFPS152.TabStop = True
-        Me.radFPS152.Text = "15fps"
-        Me.radFPS152.UseVisualStyleBackColor = True
+        Me.radFPS15.AutoSize = True
+        Me.radFPS15.Location = New System.Drawing.Point(18, 76)
+        Me.radFPS15.Name = "radFPS15"
+        Me.radFPS15.Size = New System.Drawing.Size(39, 17)
+        Me.radFPS15.TabIndex = 2
+        Me.radFPS15.TabStop = True
+        Me.radFPS15.Text = "15fps"
+        Me.radFPS15.UseVisualStyleBackColor = True
         '
-        'radFPS202
+        'radFPS20
         '
-        Me.radFPS202.AutoSize = True
-        Me.radFPS202.Location = New System.Drawing.Point(18, 53)
-        Me.radFPS202.Name = "radFPS20"
-        Me.radFPS202.Size = New System.Drawing.Size(39, 17)
-        Me.radFPS202.TabIndex = 1
-        Me.radFPS202.TabStop = True
-        Me.radFPS202.Text = "20fps"
-        Me.radFPS202.UseVisualStyleBackColor = True
+        Me.radFPS20.AutoSize = True
+        Me.radFPS20.Location = New System.Drawing.Point(18, 53)
+        Me.radFPS20.Name = "radFPS20"
+        Me.radFPS20.Size = New System.Drawing.Size(39, 17)
+        Me.radFPS20.TabIndex = 1
+        Me.radFPS20.TabStop = True
+        Me.radFPS20.Text = "20fps"
+        Me.radFPS20.UseVisualStyleBackColor = True
         '
-        'radFPSMax2
+        'radFPSMax
         '
-        Me.radFPSMax2.AutoSize = True
-        Me.radFPSMax2.Location = New System.Drawing.Point(18, 30)
-        Me.radFPSMax2.Name = "radFPSMax"
-        Me.radFPSMax2.Size = New System.Drawing.Size(48, 17)
-        Me.radFPSMax2.TabIndex = 0
-        Me.radFPSMax2.TabStop = True
-        Me.radFPSMax2.Text = "Max"
-        Me.radFPSMax2.UseVisualStyleBackColor = True
+        Me.radFPSMax.AutoSize = True
+        Me.radFPSMax.Location = New System.Drawing.Point(18, 30)
+        Me.radFPSMax.Name = "radFPSMax"
+        Me.radFPSMax.Size = New System.Drawing.Size(48, 17)
+        Me.radFPSMax.TabIndex = 0
+        Me.radFPSMax.TabStop = True
+        Me.radFPSMax.Text = "Max"
+        Me.radFPSMax.UseVisualStyleBackColor = True
         '
         'GroupBox3
         '
@@ -583,16 +583,16 @@ Partial Class frmSettings
         Me.numAutoScreenshotInterval.TabIndex = 1
         Me.numAutoScreenshotInterval.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
-        'chkAutoScreenshot2
+        'chkAutoScreenshot
         '
-        Me.chkAutoScreenshot2.AutoSize = True
-        Me.chkAutoScreenshot2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkAutoScreenshot2.Location = New System.Drawing.Point(15, 18)
-        Me.chkAutoScreenshot2.Name = "chkAutoScreenshot"
-        Me.chkAutoScreenshot2.Size = New System.Drawing.Size(206, 17)
-        Me.chkAutoScreenshot2.TabIndex = 0
-        Me.chkAutoScreenshot2.Text = "Automatically take screenshots:"
-        Me.chkAutoScreenshot2.UseVisualStyleBackColor = True
+        Me.chkAutoScreenshot.AutoSize = True
+        Me.chkAutoScreenshot.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkAutoScreenshot.Location = New System.Drawing.Point(15, 18)
+        Me.chkAutoScreenshot.Name = "chkAutoScreenshot"
+        Me.chkAutoScreenshot.Size = New System.Drawing.Size(206, 17)
+        Me.chkAutoScreenshot.TabIndex = 0
+        Me.chkAutoScreenshot.Text = "Automatically take screenshots:"
+        Me.chkAutoScreenshot.UseVisualStyleBackColor = True
         '
         'label17
         '
@@ -626,19 +626,19 @@ Partial Class frmSettings
         Me.chkMotionDetect.Text = "Enable motion:"
         Me.chkMotionDetect.UseVisualStyleBackColor = True
         '
-        'TabControl12
+        'TabControl1
         '
-        Me.TabControl12.Controls.Add(Me.TabPage1)
-        Me.TabControl12.Controls.Add(Me.TabPage2)
-        Me.TabControl12.Controls.Add(Me.TabPage3)
-        Me.TabControl12.Controls.Add(Me.TabPage4)
-        Me.TabControl12.Controls.Add(Me.TabPage5)
-        Me.TabControl12.Controls.Add(Me.TabPage6)
-        Me.TabControl12.Location = New System.Drawing.Point(12, 12)
-        Me.TabControl12.Name = "TabControl1"
-        Me.TabControl12.SelectedIndex = 0
-        Me.TabControl12.Size = New System.Drawing.Size(575, 362)
-        Me.TabControl12.TabIndex = 8
+        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Controls.Add(Me.TabPage2)
+        Me.TabControl1.Controls.Add(Me.TabPage3)
+        Me.TabControl1.Controls.Add(Me.TabPage4)
+        Me.TabControl1.Controls.Add(Me.TabPage5)
+        Me.TabControl1.Controls.Add(Me.TabPage6)
+        Me.TabControl1.Location = New System.Drawing.Point(12, 12)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(575, 362)
+        Me.TabControl1.TabIndex = 8
         '
         'TabPage1
         '
@@ -646,16 +646,16 @@ Partial Class frmSettings
         Me.TabPage1.Controls.Add(Me.chkAutoReconnect)
         Me.TabPage1.Controls.Add(Me.chkDisconnectOnMinimise)
         Me.TabPage1.Controls.Add(Me.txtCameraURL)
-        Me.TabPage1.Controls.Add(Me.chkCameraAutoConnect2)
+        Me.TabPage1.Controls.Add(Me.chkCameraAutoConnect)
         Me.TabPage1.Controls.Add(Me.Label3)
         Me.TabPage1.Controls.Add(Me.Label8)
         Me.TabPage1.Controls.Add(Me.Label2)
-        Me.TabPage1.Controls.Add(Me.numCameraReconnectTimeout2)
+        Me.TabPage1.Controls.Add(Me.numCameraReconnectTimeout)
         Me.TabPage1.Controls.Add(Me.Label4)
         Me.TabPage1.Controls.Add(Me.Label9)
         Me.TabPage1.Controls.Add(Me.Label1)
         Me.TabPage1.Controls.Add(Me.Label7)
-        Me.TabPage1.Controls.Add(Me.numCameraPort2)
+        Me.TabPage1.Controls.Add(Me.numCameraPort)
         Me.TabPage1.Controls.Add(Me.numCameraTimeout)
         Me.TabPage1.Controls.Add(Me.txtCameraLogin)
         Me.TabPage1.Controls.Add(Me.Label6)
@@ -704,7 +704,7 @@ Partial Class frmSettings
         'TabPage3
         '
         Me.TabPage3.Controls.Add(Me.label12)
-        Me.TabPage3.Controls.Add(Me.chkAutoScreenshot2)
+        Me.TabPage3.Controls.Add(Me.chkAutoScreenshot)
         Me.TabPage3.Controls.Add(Me.label112)
         Me.TabPage3.Controls.Add(Me.numAutoScreenshotInterval)
         Me.TabPage3.Controls.Add(Me.label10)
@@ -990,8 +990,8 @@ Partial Class frmSettings
         Me.TabPage6.Controls.Add(Me.label262)
         Me.TabPage6.Controls.Add(Me.txtEmailPassword)
         Me.TabPage6.Controls.Add(Me.txtEmailUserName)
-        Me.TabPage6.Controls.Add(Me.chkEmailSSL2)
-        Me.TabPage6.Controls.Add(Me.lblEmailQueue2)
+        Me.TabPage6.Controls.Add(Me.chkEmailSSL)
+        Me.TabPage6.Controls.Add(Me.lblEmailQueue)
         Me.TabPage6.Controls.Add(Me.label272)
         Me.TabPage6.Controls.Add(Me.butClearEmailQueue)
         Me.TabPage6.Controls.Add(Me.label282)
@@ -1109,26 +1109,26 @@ Partial Class frmSettings
         Me.txtEmailUserName.Size = New System.Drawing.Size(237, 20)
         Me.txtEmailUserName.TabIndex = 59
         '
-        'chkEmailSSL2
+        'chkEmailSSL
         '
-        Me.chkEmailSSL2.AutoSize = True
-        Me.chkEmailSSL2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkEmailSSL2.Location = New System.Drawing.Point(357, 41)
-        Me.chkEmailSSL2.Name = "chkEmailSSL"
-        Me.chkEmailSSL2.Size = New System.Drawing.Size(92, 17)
-        Me.chkEmailSSL2.TabIndex = 60
-        Me.chkEmailSSL2.Text = "Use SSL/TLS"
-        Me.chkEmailSSL2.UseVisualStyleBackColor = True
+        Me.chkEmailSSL.AutoSize = True
+        Me.chkEmailSSL.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkEmailSSL.Location = New System.Drawing.Point(357, 41)
+        Me.chkEmailSSL.Name = "chkEmailSSL"
+        Me.chkEmailSSL.Size = New System.Drawing.Size(92, 17)
+        Me.chkEmailSSL.TabIndex = 60
+        Me.chkEmailSSL.Text = "Use SSL/TLS"
+        Me.chkEmailSSL.UseVisualStyleBackColor = True
         '
-        'lblEmailQueue2
+        'lblEmailQueue
         '
-        Me.lblEmailQueue2.AutoSize = True
-        Me.lblEmailQueue2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblEmailQueue2.Location = New System.Drawing.Point(364, 196)
-        Me.lblEmailQueue2.Name = "lblEmailQueue"
-        Me.lblEmailQueue2.Size = New System.Drawing.Size(13, 13)
-        Me.lblEmailQueue2.TabIndex = 65
-        Me.lblEmailQueue2.Text = "0"
+        Me.lblEmailQueue.AutoSize = True
+        Me.lblEmailQueue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblEmailQueue.Location = New System.Drawing.Point(364, 196)
+        Me.lblEmailQueue.Name = "lblEmailQueue"
+        Me.lblEmailQueue.Size = New System.Drawing.Size(13, 13)
+        Me.lblEmailQueue.TabIndex = 65
+        Me.lblEmailQueue.Text = "0"
         '
         'label272
         '
@@ -1221,7 +1221,7 @@ Partial Class frmSettings
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.butClose
         Me.ClientSize = New System.Drawing.Size(599, 426)
-        Me.Controls.Add(Me.TabControl12)
+        Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.butClose)
         Me.Controls.Add(Me.butSaveAndClose)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -1231,15 +1231,15 @@ Partial Class frmSettings
         Me.Name = "frmSettings"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "JCam settings"
-        CType(Me.numCameraReconnectTimeout2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numCameraReconnectTimeout, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.numCameraTimeout, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.numCameraPort2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numCameraPort, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox22.ResumeLayout(False)
         Me.GroupBox22.PerformLayout()
         Me.GroupBox3.ResumeLayout(False)
         Me.GroupBox3.PerformLayout()
         CType(Me.numAutoScreenshotInterval, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.TabControl12.ResumeLayout(False)
+        Me.TabControl1.ResumeLayout(False)
         Me.TabPage1.ResumeLayout(False)
         Me.TabPage1.PerformLayout()
         Me.TabPage2.ResumeLayout(False)
@@ -1267,7 +1267,7 @@ Partial Class frmSettings
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents txtCameraPassword As System.Windows.Forms.TextBox
     Friend WithEvents txtCameraLogin As System.Windows.Forms.TextBox
-    Friend WithEvents numCameraPort2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numCameraPort As System.Windows.Forms.NumericUpDown
     Friend WithEvents txtCameraURL As System.Windows.Forms.TextBox
     Friend WithEvents butSaveAndClose As System.Windows.Forms.Button
     Friend WithEvents butClose As System.Windows.Forms.Button
@@ -1277,9 +1277,9 @@ Partial Class frmSettings
     Friend WithEvents txtCameraVideoStream As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents numCameraReconnectTimeout2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numCameraReconnectTimeout As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents chkCameraAutoConnect2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCameraAutoConnect As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents radResolutionDefault As System.Windows.Forms.RadioButton
@@ -1288,25 +1288,25 @@ Partial Class frmSettings
     Friend WithEvents radFPS1e5 As System.Windows.Forms.RadioButton
     Friend WithEvents radFPS1e4 As System.Windows.Forms.RadioButton
     Friend WithEvents radFPS1e3 As System.Windows.Forms.RadioButton
-    Friend WithEvents radFPS1e22 As System.Windows.Forms.RadioButton
-    Friend WithEvents radFPS12 As System.Windows.Forms.RadioButton
+    Friend WithEvents radFPS1e2 As System.Windows.Forms.RadioButton
+    Friend WithEvents radFPS1 As System.Windows.Forms.RadioButton
     Friend WithEvents radFPS2 As System.Windows.Forms.RadioButton
-    Friend WithEvents radFPS32 As System.Windows.Forms.RadioButton
-    Friend WithEvents radFPS52 As System.Windows.Forms.RadioButton
-    Friend WithEvents radFPS102 As System.Windows.Forms.RadioButton
-    Friend WithEvents radFPS152 As System.Windows.Forms.RadioButton
-    Friend WithEvents radFPS202 As System.Windows.Forms.RadioButton
-    Friend WithEvents radFPSMax2 As System.Windows.Forms.RadioButton
+    Friend WithEvents radFPS3 As System.Windows.Forms.RadioButton
+    Friend WithEvents radFPS5 As System.Windows.Forms.RadioButton
+    Friend WithEvents radFPS10 As System.Windows.Forms.RadioButton
+    Friend WithEvents radFPS15 As System.Windows.Forms.RadioButton
+    Friend WithEvents radFPS20 As System.Windows.Forms.RadioButton
+    Friend WithEvents radFPSMax As System.Windows.Forms.RadioButton
     Friend WithEvents chkDisconnectOnMinimise As System.Windows.Forms.CheckBox
     Friend WithEvents label12 As System.Windows.Forms.Label
     Friend WithEvents label112 As System.Windows.Forms.Label
     Friend WithEvents label10 As System.Windows.Forms.Label
     Friend WithEvents numAutoScreenshotInterval As System.Windows.Forms.NumericUpDown
-    Friend WithEvents chkAutoScreenshot2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAutoScreenshot As System.Windows.Forms.CheckBox
     Friend WithEvents chkMotionDetect As System.Windows.Forms.CheckBox
     Friend WithEvents chkMotionScreenshot As System.Windows.Forms.CheckBox
     Friend WithEvents label17 As System.Windows.Forms.Label
-    Friend WithEvents TabControl12 As System.Windows.Forms.TabControl
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
@@ -1333,8 +1333,8 @@ Partial Class frmSettings
     Friend WithEvents label262 As System.Windows.Forms.Label
     Friend WithEvents txtEmailPassword As System.Windows.Forms.MaskedTextBox
     Friend WithEvents txtEmailUserName As System.Windows.Forms.TextBox
-    Friend WithEvents chkEmailSSL2 As System.Windows.Forms.CheckBox
-    Friend WithEvents lblEmailQueue2 As System.Windows.Forms.Label
+    Friend WithEvents chkEmailSSL As System.Windows.Forms.CheckBox
+    Friend WithEvents lblEmailQueue As System.Windows.Forms.Label
     Friend WithEvents label272 As System.Windows.Forms.Label
     Friend WithEvents butClearEmailQueue As System.Windows.Forms.Button
     Friend WithEvents label282 As System.Windows.Forms.Label

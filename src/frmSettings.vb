@@ -14,15 +14,15 @@ Public Class frmSettings
 
             'Load simple settings
             txtCameraURL.Text = cfg.cameraURL
-            numCameraPort2.Value = cfg.cameraPort
+            numCameraPort.Value = cfg.cameraPort
             txtCameraLogin.Text = cfg.cameraLogin
             ' The value is stored encrypted, so it must be decrypted with the same key that
             ' _saveSettings passes to Encrypt.
             txtCameraPassword.Text = AppConstants.Decrypt(cfg.cameraPassword, AppConstants.LookupKey)
             txtCameraVideoStream.Text = cfg.cameraStreamPage
             numCameraTimeout.Value = cfg.cameraTimeout
-            numCameraReconnectTimeout2.Value = cfg.cameraReconnectTimeout
-            chkCameraAutoConnect2.Checked = cfg.cameraAutoConnect
+            numCameraReconnectTimeout.Value = cfg.cameraReconnectTimeout
+            chkCameraAutoConnect.Checked = cfg.cameraAutoConnect
             chkDisconnectOnMinimise.Checked = cfg.disconnectOnMinimise
             chkAutoReconnect.Checked = cfg.cameraAutoReconnect
 
@@ -43,23 +43,23 @@ Public Class frmSettings
             ' The FPS strings must match the ones written in _saveSettings exactly. An empty
             ' string means Max, and any other value leaves no FPS option checked.
             If cfg.cameraFPS = String.Empty Then
-                radFPSMax2.Checked = True
+                radFPSMax.Checked = True
             ElseIf cfg.cameraFPS = "20" Then
-                radFPS202.Checked = True
+                radFPS20.Checked = True
             ElseIf cfg.cameraFPS = "15" Then
-                radFPS152.Checked = True
+                radFPS15.Checked = True
             ElseIf cfg.cameraFPS = "10" Then
-                radFPS102.Checked = True
+                radFPS10.Checked = True
             ElseIf cfg.cameraFPS = "5" Then
-                radFPS52.Checked = True
+                radFPS5.Checked = True
             ElseIf cfg.cameraFPS = "3" Then
-                radFPS32.Checked = True
+                radFPS3.Checked = True
             ElseIf cfg.cameraFPS = "2" Then
                 radFPS2.Checked = True
             ElseIf cfg.cameraFPS = "1" Then
-                radFPS12.Checked = True
+                radFPS1.Checked = True
             ElseIf cfg.cameraFPS = ".01" Then
-                radFPS1e22.Checked = True
+                radFPS1e2.Checked = True
             ElseIf cfg.cameraFPS = ".001" Then
                 radFPS1e3.Checked = True
             ElseIf cfg.cameraFPS = ".0001" Then
@@ -71,7 +71,7 @@ Public Class frmSettings
 
             'Lets load settings for the screenshots
             tmpStage = "loading auto screenshot settings."
-            chkAutoScreenshot2.Checked = cfg.autoScreenshot
+            chkAutoScreenshot.Checked = cfg.autoScreenshot
             numAutoScreenshotInterval.Value = cfg.autoScreenshotInterval
 
             'Load settings for motion detection
@@ -97,7 +97,7 @@ Public Class frmSettings
             txtEmailCC.Text = SettingsAccessor.GetSettings().emailCC
             numEmailPort.Value = SettingsAccessor.GetSettings().emailPort
             numEmailQueueMax.Value = SettingsAccessor.GetSettings().emailQueueMax
-            chkEmailSSL2.Checked = SettingsAccessor.GetSettings().emailSSL
+            chkEmailSSL.Checked = SettingsAccessor.GetSettings().emailSSL
             txtEmailUserName.Text = SettingsAccessor.GetSettings().emailUsername
             txtEmailPassword.Text = AppConstants.Decrypt(cfg.emailPassword, AppConstants.LookupKey)
             numEmailGroupingTime.Value = SettingsAccessor.GetSettings().emailGroupingTime
@@ -125,14 +125,14 @@ Public Class frmSettings
             cfg.cameraURL = txtCameraURL.Text
             ' The control has no decimal places, so the conversion gives a whole number within 1
             ' to 65535.
-            cfg.cameraPort = Convert.ToInt32(numCameraPort2.Value)
+            cfg.cameraPort = Convert.ToInt32(numCameraPort.Value)
             cfg.cameraLogin = txtCameraLogin.Text
             ' Passwords are written encrypted, never as the plain text from the box.
             cfg.cameraPassword = AppConstants.Encrypt(txtCameraPassword.Text, AppConstants.LookupKey)
             cfg.cameraStreamPage = txtCameraVideoStream.Text
             cfg.cameraTimeout = numCameraTimeout.Value
-            cfg.cameraReconnectTimeout = Convert.ToInt32(numCameraReconnectTimeout2.Value)
-            cfg.cameraAutoConnect = chkCameraAutoConnect2.Checked
+            cfg.cameraReconnectTimeout = Convert.ToInt32(numCameraReconnectTimeout.Value)
+            cfg.cameraAutoConnect = chkCameraAutoConnect.Checked
             cfg.disconnectOnMinimise = chkDisconnectOnMinimise.Checked
             cfg.cameraAutoReconnect = chkAutoReconnect.Checked
 
@@ -150,23 +150,23 @@ Public Class frmSettings
             tmpStage = "saving camera video FPS"
             ' If no FPS option is checked, no branch runs and cfg.cameraFPS keeps its previous
             ' value.
-            If radFPSMax2.Checked Then
+            If radFPSMax.Checked Then
                 cfg.cameraFPS = String.Empty
-            ElseIf radFPS202.Checked Then
+            ElseIf radFPS20.Checked Then
                 cfg.cameraFPS = "20"
-            ElseIf radFPS152.Checked Then
+            ElseIf radFPS15.Checked Then
                 cfg.cameraFPS = "15"
-            ElseIf radFPS102.Checked Then
+            ElseIf radFPS10.Checked Then
                 cfg.cameraFPS = "10"
-            ElseIf radFPS52.Checked Then
+            ElseIf radFPS5.Checked Then
                 cfg.cameraFPS = "5"
-            ElseIf radFPS32.Checked Then
+            ElseIf radFPS3.Checked Then
                 cfg.cameraFPS = "3"
             ElseIf radFPS2.Checked Then
                 cfg.cameraFPS = "2"
-            ElseIf radFPS12.Checked Then
+            ElseIf radFPS1.Checked Then
                 cfg.cameraFPS = "1"
-            ElseIf radFPS1e22.Checked Then
+            ElseIf radFPS1e2.Checked Then
                 cfg.cameraFPS = ".01"
             ElseIf radFPS1e3.Checked Then
                 cfg.cameraFPS = ".001"
@@ -179,7 +179,7 @@ Public Class frmSettings
             tmpStage = "saving auto screenshot settings"
 
             'Save auto screenshot settings
-            cfg.autoScreenshot = chkAutoScreenshot2.Checked
+            cfg.autoScreenshot = chkAutoScreenshot.Checked
             cfg.autoScreenshotInterval = Convert.ToInt32(numAutoScreenshotInterval.Value)
 
             tmpStage = "saving motion detection settings"
@@ -205,7 +205,7 @@ Public Class frmSettings
             cfg.emailCC = txtEmailCC.Text
             cfg.emailPort = numEmailPort.Value
             cfg.emailQueueMax = numEmailQueueMax.Value
-            cfg.emailSSL = chkEmailSSL2.Checked
+            cfg.emailSSL = chkEmailSSL.Checked
             cfg.emailUsername = txtEmailUserName.Text
             cfg.emailPassword = AppConstants.Encrypt(txtEmailPassword.Text, AppConstants.LookupKey)
             cfg.emailGroupingTime = numEmailGroupingTime.Value
@@ -238,7 +238,7 @@ Public Class frmSettings
 
         ' The queue count is read once when the form opens. It is refreshed only after the queue
         ' is cleared.
-        lblEmailQueue2.Text = MyForms.getInstance.getMailer.EmailQueueCount()
+        lblEmailQueue.Text = MyForms.getInstance.getMailer.EmailQueueCount()
 
         ' This only ever turns TopMost on. When the mailer is not TopMost, this form keeps its own
         ' setting.
@@ -267,7 +267,7 @@ Public Class frmSettings
 
     Private Sub btnClearEmailQueue_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butClearEmailQueue.Click
         MyForms.getInstance.getMailer.ClearEmailQueue()
-        lblEmailQueue2.Text = MyForms.getInstance.getMailer.EmailQueueCount()
+        lblEmailQueue.Text = MyForms.getInstance.getMailer.EmailQueueCount()
     End Sub
 
     Private Sub butGmailDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butEmailGmail.Click
@@ -276,6 +276,6 @@ Public Class frmSettings
         ' addresses are left as they are.
         txtEmailSMTP.Text = "smtp.googlemail.com"
         numEmailPort.Value = 587
-        chkEmailSSL2.Checked = True
+        chkEmailSSL.Checked = True
     End Sub
 End Class

@@ -37,10 +37,10 @@ Public Class EmailTests
 
         Dim settings As New frmSettings
         settings.Show()
-        Assert.That(settings.lblEmailQueue2.Text, [Is].EqualTo("2"))
-        settings.TabControl12.SelectedTab = settings.TabPage6
+        Assert.That(settings.lblEmailQueue.Text, [Is].EqualTo("2"))
+        settings.TabControl1.SelectedTab = settings.TabPage6
         settings.butClearEmailQueue.PerformClick()
-        Assert.That(settings.lblEmailQueue2.Text, [Is].EqualTo("0"))
+        Assert.That(settings.lblEmailQueue.Text, [Is].EqualTo("0"))
         Assert.That(main.EmailQueueCount(), [Is].EqualTo(0))
         settings.Close()
     End Sub

@@ -16,7 +16,7 @@ Public Class SettingsTests
         settings.Show()
         Assert.That(settings.txtCameraPassword.Text, [Is].EqualTo("secret"))
         Assert.That(settings.txtEmailPassword.Text, [Is].Empty)
-        Assert.That(settings.lblEmailQueue2.Text, [Is].EqualTo("0"))
+        Assert.That(settings.lblEmailQueue.Text, [Is].EqualTo("0"))
 
         settings.txtCameraPassword.Text = "new camera secret"
         settings.numAutoScreenshotInterval.Value = 7
@@ -37,11 +37,11 @@ Public Class SettingsTests
         OpenMain()
         Dim settings As New frmSettings
         settings.Show()
-        settings.TabControl12.SelectedTab = settings.TabPage6
+        settings.TabControl1.SelectedTab = settings.TabPage6
         settings.butEmailGmail.PerformClick()
         Assert.That(settings.txtEmailSMTP.Text, [Is].EqualTo("smtp.googlemail.com"))
         Assert.That(settings.numEmailPort.Value, [Is].EqualTo(587))
-        Assert.That(settings.chkEmailSSL2.Checked)
+        Assert.That(settings.chkEmailSSL.Checked)
 
         settings.txtCameraLogin.Text = "someone else"
         settings.butClose.PerformClick()
