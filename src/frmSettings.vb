@@ -238,11 +238,11 @@ Public Class frmSettings
 
         ' The queue count is read once when the form opens. It is refreshed only after the queue
         ' is cleared.
-        lblEmailQueue.Text = MyForms.getInstance.getMailer.EmailQueueCount()
+        lblEmailQueue.Text = My.Forms.frmMain.EmailQueueCount()
 
-        ' This only ever turns TopMost on. When the mailer is not TopMost, this form keeps its own
+        ' This only ever turns TopMost on. When the main window is not TopMost, this form keeps its own
         ' setting.
-        If MyForms.getInstance.getMailer.TopMost Then
+        If My.Forms.frmMain.TopMost Then
             Me.TopMost = True
         End If
 
@@ -257,17 +257,17 @@ Public Class frmSettings
     Private Sub butSaveAndClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butSaveAndClose.Click
         On Error Resume Next
 
-        ' Saving comes first so the mailer reloads the new values. Because of On Error Resume
+        ' Saving comes first so the main window reloads the new values. Because of On Error Resume
         ' Next, a failure in the reload still lets the form close.
         _saveSettings()
         'reload settings
-        MyForms.getInstance.getMailer._loadSettings()
+        My.Forms.frmMain._loadSettings()
         Me.Close()
     End Sub
 
     Private Sub btnClearEmailQueue_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butClearEmailQueue.Click
-        MyForms.getInstance.getMailer.ClearEmailQueue()
-        lblEmailQueue.Text = MyForms.getInstance.getMailer.EmailQueueCount()
+        My.Forms.frmMain.ClearEmailQueue()
+        lblEmailQueue.Text = My.Forms.frmMain.EmailQueueCount()
     End Sub
 
     Private Sub butGmailDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butEmailGmail.Click

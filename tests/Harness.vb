@@ -39,13 +39,13 @@ Friend Module Harness
     End Function
 
     Public Function OpenMain() As JCam.frmMain
-        Dim main As JCam.frmMain = JCam.MyForms.getInstance.getMailer()
+        Dim main As JCam.frmMain = JCam.My.Forms.frmMain
         main.Show()
         Return main
     End Function
 
     Public Sub CloseMain()
-        JCam.MyForms.getInstance.getMailer().Close()
+        JCam.My.Forms.frmMain.Close()
     End Sub
 
     ''' <summary>
