@@ -55,16 +55,21 @@ Public Class EmailTests
                                                        output.AppendLine(e.Data)
                                                    End SyncLock
                                                End Sub
+        Dim received As Func(Of String) = Function()
+                                              SyncLock output
+                                                  Return output.ToString()
+                                              End SyncLock
+                                          End Function
         server.Start()
         server.BeginOutputReadLine()
         Try
             Dim main = OpenMain()
             main.mnuConnect.PerformClick()
-            Assert.That(Pump(Function() output.ToString().Contains("END MESSAGE"), 15), main.lblStatus.Text)
+            Assert.That(Pump(Function() received().Contains("END MESSAGE"), 15), main.lblStatus.Text)
         Finally
             server.Kill()
         End Try
-        Dim message = output.ToString()
+        Dim message = received()
         Assert.That(message, Does.Contain("To: owner@example.com"))
         Assert.That(message, Does.Contain("Cc: neighbour@example.com"))
         Assert.That(message, Does.Contain("From: jcam@example.com"))
