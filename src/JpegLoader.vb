@@ -1,132 +1,112 @@
 Imports System.IO
-Imports System.Net
-Imports System.Text
 Imports System.Threading
 
 ''' <summary>
-''' The fetch: requests the camera's MJPEG stream and cuts the JPEGs out of it on its own thread.
+''' This class will fetch JPEGs.
 ''' </summary>
 Partial Public NotInheritable Class JpegLoader
-    Private mRequest As HttpWebRequest
-    Private mStopRequested As Boolean
+
+#Region " Declarations "
+    Private mBitmap As Bitmap
+    Private mBitmapImage As System.Windows.Media.Imaging.BitmapImage
+    Public Delegate Sub RefreshHandler()
+    Public Delegate Sub StatusHandler(ByVal status As String)
+    Public Delegate Sub StopHandler()
+    Private FetchStartHandler As RefreshHandler
+    Private StatusChangedHandler As StatusHandler
+    Private StopRequestHandler As StopHandler
     ''' <summary>
-    ''' The shortest time in seconds between two frames that are handed on; 0 hands on every frame.
+    ''' The two bytes FF D8 are the JPEG start-of-image marker that begins every JPEG stream.
     ''' </summary>
-    Private mFrameInterval As Double
-    Private mLastFrameTime As DateTime
-
-    Public Property CurrentImage As System.Windows.Media.Imaging.BitmapImage
-        Get
-            Return mBitmapImage
-        End Get
-        Set(ByVal value As System.Windows.Media.Imaging.BitmapImage)
-            mBitmapImage = value
-        End Set
-    End Property
-
-    Public ReadOnly Property CurrentBitmap As Bitmap
-        Get
-            Return mBitmap
-        End Get
-    End Property
-
+    Private JPEGStartMarker As Byte() = New Byte(1) {&HFF, &HD8}
+    Private bRXJpeg As Boolean
+    Private Frame As Byte()
+    Private mJPEGFetchThread As Thread
     ''' <summary>
-    ''' The JPEG bytes of the newest frame handed on; Nothing before the first one.
+    ''' Shared by every JpegLoader instance, and created unsignaled.
     ''' </summary>
-    Public ReadOnly Property CurrentFrame As Byte()
-        Get
-            Return Frame
-        End Get
-    End Property
+    Public Shared ReadyEvent As New ManualResetEvent(False)
+#End Region
+
+    ' To communicate with the form we use events
+    ''' <summary>
+    ''' Raised every time a new frame is obtained.
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Event FrameReady As EventHandler(Of ImageLoadedEventArgs)
 
     ''' <summary>
-    ''' Starts fetching with the camera settings. The handlers are called on the fetch thread.
+    ''' Starting with an empty image keeps CurrentImage non-null before the first frame arrives.
     ''' </summary>
-    Public Sub StartFetch(ByVal fetchStart As RefreshHandler, ByVal statusChanged As StatusHandler, ByVal stopRequest As StopHandler)
-        FetchStartHandler = fetchStart
-        StatusChangedHandler = statusChanged
-        StopRequestHandler = stopRequest
-        mStopRequested = False
-        ReadyEvent.Reset()
-        mJPEGFetchThread = New Thread(AddressOf Fetch) With {.IsBackground = True}
-        mJPEGFetchThread.Start()
+    Public Sub New()
+        CurrentImage = New System.Windows.Media.Imaging.BitmapImage
     End Sub
 
-    ''' <summary>
-    ''' Ends the fetch and waits for its thread; StopRequestHandler is not called.
-    ''' </summary>
-    Public Sub StopFetch()
-        mStopRequested = True
-        If mRequest IsNot Nothing Then mRequest.Abort()
-        If mJPEGFetchThread IsNot Nothing Then mJPEGFetchThread.Join()
-    End Sub
+    Friend NotInheritable Class ImageLoadWorker
+        Public IsPrimary As Boolean
+        Public Data As Byte()
+        Public Owner As JpegLoader
 
-    Private Sub Fetch()
-        Dim cfg As My.MySettings = GetSettings()
-        Dim url As String = cfg.cameraURL & ":" & cfg.cameraPort & "/" & cfg.cameraStreamPage
-        If cfg.cameraResolution <> String.Empty Then url &= "?resolution=" & cfg.cameraResolution.Split(";"c)(0)
-        mFrameInterval = If(cfg.cameraFPS = String.Empty, 0, 1 / Val(cfg.cameraFPS))
-        mLastFrameTime = DateTime.MinValue
-        FetchStartHandler()
-        Try
-            StatusChangedHandler("Connecting to " & url)
-            mRequest = CType(WebRequest.Create(url), HttpWebRequest)
-            mRequest.Timeout = cfg.cameraTimeout * 1000
-            mRequest.ReadWriteTimeout = cfg.cameraTimeout * 1000
-            Dim credentials As String = cfg.cameraLogin & ":" & AppConstants.Decrypt(cfg.cameraPassword, AppConstants.LookupKey)
-            mRequest.Headers(HttpRequestHeader.Authorization) = "Basic " & Convert.ToBase64String(Encoding.UTF8.GetBytes(credentials))
-            Using response As WebResponse = mRequest.GetResponse()
-                StatusChangedHandler("Connected")
-                Dim context As New ReadContext With {.Bytes = New Byte(8191) {}, .Owner = Me}
-                Dim job As New ReadContext.ReadJob With {.Reader = New BinaryReader(response.GetResponseStream()), .Context = context}
-                job.Execute()
-            End Using
-            StatusChangedHandler("Disconnected")
-        Catch ex As Exception
-            ' An error stays in the status line, unless it comes from a requested stop.
-            StatusChangedHandler(If(mStopRequested, "Disconnected", "Error: " & ex.Message))
-        End Try
-        If Not mStopRequested Then StopRequestHandler()
-    End Sub
+        ''' <summary>
+        ''' Copies references only, so both workers share one Data array; passing Nothing leaves
+        ''' every field at its default.
+        ''' </summary>
+        Public Sub New(ByVal other As ImageLoadWorker)
+            If other IsNot Nothing Then
+                IsPrimary = other.IsPrimary
+                Owner = other.Owner
+                Data = other.Data
+            End If
+        End Sub
 
-    ''' <summary>
-    ''' Reads the stream until it ends or a stop is requested, cutting out each JPEG from its start
-    ''' marker to its end marker (FF D9).
-    ''' </summary>
-    Friend Sub ReadFrame(ByVal reader As BinaryReader, ByVal bytes As Byte())
-        Dim jpeg As New MemoryStream()
-        Dim previous As Byte = 0
-        bRXJpeg = False
-        Do Until mStopRequested
-            Dim count As Integer = reader.Read(bytes, 0, bytes.Length)
-            If count = 0 Then Exit Do
-            For i As Integer = 0 To count - 1
-                If bRXJpeg Then
-                    jpeg.WriteByte(bytes(i))
-                    If previous = &HFF AndAlso bytes(i) = &HD9 Then
-                        bRXJpeg = False
-                        HandOn(jpeg.ToArray())
-                        jpeg.SetLength(0)
-                    End If
-                ElseIf previous = JPEGStartMarker(0) AndAlso bytes(i) = JPEGStartMarker(1) Then
-                    bRXJpeg = True
-                    jpeg.Write(JPEGStartMarker, 0, JPEGStartMarker.Length)
-                End If
-                previous = bytes(i)
-            Next
-        Loop
-    End Sub
+        Public Sub Run()
+            ' A fresh BitmapImage is needed per frame because a BitmapImage can be initialized
+            ' only once.
+            Owner.CurrentImage = New System.Windows.Media.Imaging.BitmapImage()
+            Owner.CurrentImage.BeginInit()
+            Owner.CurrentImage.StreamSource = New MemoryStream(Data)
+            Owner.CurrentImage.EndInit()
+            ' Copying the FrameReady backing field to a local means a listener removed between the
+            ' check and the call cannot cause a null call.
+            Dim handler As EventHandler(Of ImageLoadedEventArgs) = Owner.FrameReadyEvent
+            If handler IsNot Nothing Then
+                handler.Invoke(Owner, New ImageLoadedEventArgs With {.ImageData = Owner.CurrentFrame, .Bitmap = Owner.CurrentBitmap, .Image = Owner.CurrentImage, .Loaded = IsPrimary})
+            End If
+        End Sub
+    End Class
+
+    Friend NotInheritable Class ReadContext
+        Public Bytes As Byte()
+        Public Owner As JpegLoader
+
+        Friend NotInheritable Class ReadJob
+            Public Reader As BinaryReader
+            Public Context As ReadContext
+
+            Public Sub Execute()
+                Context.Owner.ReadFrame(Reader, Context.Bytes)
+            End Sub
+        End Class
+    End Class
+End Class
+
+''' <summary>
+''' A bag representing the information about an image.
+''' </summary>
+''' <remarks></remarks>
+Public NotInheritable Class ImageLoadedEventArgs
+    Inherits EventArgs
 
     ''' <summary>
-    ''' Keeps the frame and raises FrameReady, unless it comes sooner than cameraFPS allows.
+    ''' The actual bytes of the Jpeg
     ''' </summary>
-    Private Sub HandOn(ByVal jpeg As Byte())
-        If (DateTime.Now - mLastFrameTime).TotalSeconds < mFrameInterval Then Return
-        mLastFrameTime = DateTime.Now
-        Frame = jpeg
-        mBitmap = New Bitmap(New MemoryStream(jpeg))
-        Dim worker As New ImageLoadWorker(Nothing) With {.IsPrimary = True, .Data = jpeg, .Owner = Me}
-        worker.Run()
-        ReadyEvent.Set()
-    End Sub
+    ''' <remarks></remarks>
+    Public ImageData As Byte()
+    ''' <summary>
+    ''' Bitmap representation of the image
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Bitmap As System.Drawing.Bitmap
+    Public Image As System.Windows.Media.Imaging.BitmapImage
+    Public Loaded As Boolean
 End Class

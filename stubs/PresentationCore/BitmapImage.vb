@@ -1,5 +1,5 @@
 ' Stand-in for WPF's BitmapImage (PresentationCore), which Mono lacks. It holds only the members that
-' CamControl.vb calls and renders nothing: it keeps the stream it is given.
+' JpegLoader.vb calls and renders nothing: it keeps the stream it is given.
 Namespace System.Windows.Media.Imaging
     Public Class BitmapImage
         Private mInitialised As Boolean
